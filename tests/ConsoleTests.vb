@@ -9,7 +9,7 @@ Public Class ConsoleTests
     Private ReadOnly console As New frmConsole
 
     ' Types the command into the console's text box and presses Enter; gives back the last line.
-    Private Function Enter(ByVal command As String) As String
+    Private Shared Function Enter(ByVal console As frmConsole, ByVal command As String) As String
         console.txt.Text = command
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(console.txt, {New KeyEventArgs(Keys.Enter)})
@@ -25,15 +25,15 @@ Public Class ConsoleTests
 
     <Fact>
     Public Sub Arithmetic_EvaluatesCalAndDigitsAndRejectsMalformedSums()
-        Assert.Equal("(math) 2+3*4 = 14", Enter("cal 2+3*4"))
-        Assert.Equal("(math) 7*6 = 42", Enter("7*6"))
-        Assert.Equal("Invalid command: 7*", Enter("7*"))
+        Assert.Equal("(math) 2+3*4 = 14", Enter(console, "cal 2+3*4"))
+        Assert.Equal("(math) 7*6 = 42", Enter(console, "7*6"))
+        Assert.Equal("Invalid command: 7*", Enter(console, "7*"))
     End Sub
 
     <Fact>
     Public Sub Kill_EndsProcessesOfThatName()
         Dim proc As Process = Process.Start(CopyProgram("nucleusdoze"), "60")
-        Assert.Equal("Killed all processes called: nucleusdoze", Enter("kill nucleusdoze"))
+        Assert.Equal("Killed all processes called: nucleusdoze", Enter(console, "kill nucleusdoze"))
         Assert.True(proc.WaitForExit(5000))
     End Sub
 
@@ -43,7 +43,7 @@ Public Class ConsoleTests
         IO.File.WriteAllText(program, "#!/bin/sh" & vbLf & "touch ""$(dirname ""$0"")/ran""" & vbLf)
         Process.Start("chmod", "+x " & program).WaitForExit()
         Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(program) & ":" & Environment.GetEnvironmentVariable("PATH"))
-        Enter("run nucleusrun.exe")
+        Enter(console, "run nucleusrun.exe")
         Dim marker As String = Path.Combine(Path.GetDirectoryName(program), "ran")
         Dim waited As Integer = 0
         While Not IO.File.Exists(marker) AndAlso waited < 5000
@@ -51,26 +51,26 @@ Public Class ConsoleTests
             waited += 100
         End While
         Assert.True(IO.File.Exists(marker))
-        Assert.Equal("No such program found", Enter("run nothing"))
+        Assert.Equal("No such program found", Enter(console, "run nothing"))
     End Sub
 
     <Fact>
     Public Sub GetUptime_GivesMinutes()
-        Assert.Matches("^System uptime: \d+ minutes\.$", Enter("get uptime"))
+        Assert.Matches("^System uptime: \d+ minutes\.$", Enter(console, "get uptime"))
     End Sub
 
     <Fact>
     Public Sub Clear_UnknownWordAndEmptyInput()
-        Assert.Equal("No such command: bogus", Enter("bogus"))
-        Assert.Equal("Invalid command: ", Enter(""))
-        Assert.Null(Enter("clear"))
+        Assert.Equal("No such command: bogus", Enter(console, "bogus"))
+        Assert.Equal("Invalid command: ", Enter(console, ""))
+        Assert.Null(Enter(console, "clear"))
     End Sub
 
     <Fact>
     Public Sub SelectingMathLine_CopiesOnlyItsResult()
         console.Show()
-        Enter("cal 2+3")
-        Enter("bogus")
+        Enter(console, "cal 2+3")
+        Enter(console, "bogus")
         console.ContextMenuStrip1.Show(console, 0, 0)
         Assert.False(console.ContextMenuStrip1.Enabled)
         console.ContextMenuStrip1.Close()
@@ -88,9 +88,7 @@ Public Class ConsoleTests
         top.btnConsole.RaiseClick()
         Dim popped As frmConsole = Global.Nucleus.My.MyProject.Forms.frmConsole
         Assert.True(popped.Visible)
-        popped.txt.Text = "close"
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).
-            Invoke(popped.txt, {New KeyEventArgs(Keys.Enter)})
+        Enter(popped, "close")
         Assert.False(popped.Visible)
         top.Close()
     End Sub

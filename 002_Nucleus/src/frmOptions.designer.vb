@@ -263,7 +263,6 @@ Partial Class frmOptions
         Me.boxEnableGmail.BackColor = System.Drawing.Color.Transparent
         Me.boxEnableGmail.BackgroundStyle.Class = ""
         Me.boxEnableGmail.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.boxEnableGmail.Enabled = False
         Me.boxEnableGmail.FocusCuesEnabled = False
         Me.boxEnableGmail.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.boxEnableGmail.Location = New System.Drawing.Point(12, 3)
