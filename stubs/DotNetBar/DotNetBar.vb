@@ -228,6 +228,7 @@ Public Class SuperTabControl
         SelectedTabIndex = selected
     End Sub
 
+    ' The designer resumes layout without performing it, which leaves the header unsized until shown.
     Protected Overrides Sub OnCreateControl()
         MyBase.OnCreateControl()
         PerformLayout()
