@@ -16,13 +16,6 @@ Public Class ConsoleTests
         Return If(console.lb.Items.Count = 0, Nothing, console.lb.Items(console.lb.Items.Count - 1).Text)
     End Function
 
-    Private Function CopyProgram(ByVal name As String) As String
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
-        IO.File.Copy("/bin/sleep", Path.Combine(dir, name))
-        Return Path.Combine(dir, name)
-    End Function
-
     <Fact>
     Public Sub Arithmetic_EvaluatesCalAndDigitsAndRejectsMalformedSums()
         Assert.Equal("(math) 2+3*4 = 14", Enter(console, "cal 2+3*4"))

@@ -66,8 +66,7 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub GmailChecker_ShowsUnreadCountFromFeed()
-        Dim mail As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(mail)
+        Dim mail As String = TempFolder()
         IO.File.WriteAllText(Path.Combine(mail, "1.txt"), "Hello")
         IO.File.WriteAllText(Path.Combine(mail, "2.txt"), "Invoice")
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)

@@ -7,12 +7,6 @@ Public Class UtilitiesTests
     Private ReadOnly util As New UtilFunctions
     Private Const TestKey As String = "Software\NucleusTests"
 
-    Private Function TempFolder() As String
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
-        Return dir
-    End Function
-
     <Fact>
     Public Sub GetDetails_MatchesExactNamesAndPrefixesCaseSensitively()
         Dim startup As New Startup
@@ -108,8 +102,7 @@ Public Class UtilitiesTests
 
     <Fact>
     Public Sub EndProcess_EndsWithAndWithoutExe()
-        Dim program As String = Path.Combine(TempFolder(), "nucleusnap")
-        IO.File.Copy("/bin/sleep", program)
+        Dim program As String = CopyProgram("nucleusnap")
         For Each name As String In {"nucleusnap", "nucleusnap.exe"}
             Dim proc As Process = Process.Start(program, "60")
             Assert.True(util.ProcessRunning("nucleusnap"))
