@@ -21,7 +21,7 @@ Public Class frmConsole
                             Try
                                 System.Diagnostics.Process.Start(txt.Text.Replace("run ", ""))
                             Catch ex As Exception
-
+                                Me.lb.Items.Add("No such program found")
                             End Try
                         Else
                             Me.lb.Items.Add("No such program found")
@@ -38,8 +38,9 @@ Public Class frmConsole
                     ElseIf txt.Text.StartsWith("search") Then
                         Dim setValue As String = txt.Text.Remove(0, 6)
                         setValue = setValue.Trim
-                        ' Spaces become "+" for the query string, so "foo bar" becomes "foo+bar".
-                        setValue = setValue.Replace(" ", "+")
+                        ' Escaped for the query string: spaces become "+", so "foo bar" becomes "foo+bar",
+                        ' and "&", "#" or "+" become "%26", "%23" or "%2B".
+                        setValue = Net.WebUtility.UrlEncode(setValue)
                         System.Diagnostics.Process.Start("http://www.google.com.au/#hl=en&output=search&q=" & setValue)
                         Me.lb.Items.Add("Performed search for: " & setValue)
 
@@ -63,9 +64,9 @@ Public Class frmConsole
                             lb.Items.Add(util.GetWindowsSerial("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\", "DigitalProductId"))
                         End If
                         If txt.Text = "get uptime" Then
-                            Dim uptime As Double = Environment.TickCount
-                            ' TickCount is in milliseconds; 7,200,000 ms gives 120 minutes, with
-                            ' the remainder truncated.
+                            Dim uptime As Double = Stopwatch.GetTimestamp() / Stopwatch.Frequency * 1000
+                            ' The 64-bit timestamp counts from the system's start; in milliseconds, 7,200,000
+                            ' gives 120 minutes, with the remainder truncated.
                             uptime = CLng(uptime) \ 1000 \ 60
                             lb.Items.Add("System uptime: " & uptime & " minutes.")
                         End If

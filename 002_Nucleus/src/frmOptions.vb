@@ -6,13 +6,16 @@ Public Class frmOptions
         boxEnableGmail.Enabled = False
         groupGmail.Enabled = False
 
-        daemon.gmail_name = txtGmailAddress.Text
-        daemon.gmail_password = txtGmailPassword.Text
-        daemon.continue_checking = True
+        ' Only Save Preferences keeps the checked address and password; the close button discards them.
+        If Me.DialogResult = DialogResult.OK Then
+            daemon.gmail_name = txtGmailAddress.Text
+            daemon.gmail_password = txtGmailPassword.Text
+            daemon.continue_checking = True
 
-        Dim gt As New Threading.Thread(AddressOf Nucleus.daemon.check_notifications)
-        gt.IsBackground = True
-        gt.Start()
+            Dim gt As New Threading.Thread(AddressOf Nucleus.daemon.check_notifications)
+            gt.IsBackground = True
+            gt.Start()
+        End If
     End Sub
 
     Private Sub boxEnableGmail_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles boxEnableGmail.CheckedChanged
@@ -54,6 +57,7 @@ Public Class frmOptions
             End If
         End If
 
+        Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 End Class
