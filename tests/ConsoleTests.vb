@@ -32,7 +32,7 @@ Public Class ConsoleTests
 
     <Fact>
     Public Sub Run_StartsProgramOnPathAndRefusesOtherNames()
-        Dim program As String = CopyProgram("nucleusrun.exe")
+        Dim program As String = Path.Combine(TempFolder(), "nucleusrun.exe")
         IO.File.WriteAllText(program, "#!/bin/sh" & vbLf & "touch ""$(dirname ""$0"")/ran""" & vbLf)
         Process.Start("chmod", "+x " & program).WaitForExit()
         Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(program) & ":" & Environment.GetEnvironmentVariable("PATH"))
