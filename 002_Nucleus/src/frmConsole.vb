@@ -4,7 +4,7 @@ Public Class frmConsole
 
     Dim util As New UtilFunctions
 
-    Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt.KeyDown
+    Private Sub txt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
                 ' Keeps the Enter key from reaching the text box.
