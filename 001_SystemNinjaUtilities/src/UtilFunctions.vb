@@ -271,7 +271,6 @@ Public Class UtilFunctions
     Function AES_Encrypt(ByVal input As String, ByVal pass As String) As String
         Dim AES As New System.Security.Cryptography.RijndaelManaged
         Dim Hash_MD5 As New System.Security.Cryptography.MD5CryptoServiceProvider
-        Dim encrypted As String = ""
 
         Try
             Dim hash(31) As Byte
@@ -282,8 +281,7 @@ Public Class UtilFunctions
             AES.Mode = Security.Cryptography.CipherMode.ECB
             Dim AESEncrypter As System.Security.Cryptography.ICryptoTransform = AES.CreateEncryptor
             Dim Buffer As Byte() = System.Text.ASCIIEncoding.ASCII.GetBytes(input)
-            encrypted = Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-            Return encrypted
+            Return Convert.ToBase64String(AESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Catch ex As Exception
             Return input
         End Try
@@ -293,7 +291,6 @@ Public Class UtilFunctions
     Function AES_Decrypt(ByVal input As String, ByVal pass As String) As String
         Dim AES As New System.Security.Cryptography.RijndaelManaged
         Dim Hash_MD5 As New System.Security.Cryptography.MD5CryptoServiceProvider
-        Dim decrypted As String = ""
         Try
             Dim hash(31) As Byte
             Dim temp As Byte() = Hash_MD5.ComputeHash(System.Text.ASCIIEncoding.ASCII.GetBytes(pass))
@@ -303,8 +300,7 @@ Public Class UtilFunctions
             AES.Mode = Security.Cryptography.CipherMode.ECB
             Dim AESDecrypter As System.Security.Cryptography.ICryptoTransform = AES.CreateDecryptor
             Dim Buffer As Byte() = Convert.FromBase64String(input)
-            decrypted = System.Text.ASCIIEncoding.ASCII.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
-            Return decrypted
+            Return System.Text.ASCIIEncoding.ASCII.GetString(AESDecrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
         Catch ex As Exception
             Return input
         End Try
@@ -482,13 +478,9 @@ Public Class UtilFunctions
             Dim keyLength As Integer = 29
             Dim iPosEnd As Integer = 15
             Dim digitsTmp(15) As String
-            Dim b24Chars(30) As String
-            Dim sMergeTmp As String = ""
 
             For iByte = uPID To uPData
                 digitsTmp(iByte - uPID) = digits(iByte)
-
-                sMergeTmp = sMergeTmp + " " + Hex(CType(digitsTmp(iByte - uPID), Object))
             Next iByte
 
 
@@ -496,7 +488,6 @@ Public Class UtilFunctions
 
             For i = keyLength - 1 To 0 Step -1
                 If ((i + 1) Mod 6 = 0) Then
-                    b24Chars(i) = "-"
                     sCdKey = sCdKey & "-"
                 Else
                     Last = 0
@@ -507,7 +498,6 @@ Public Class UtilFunctions
                         Last = Cur Mod 24
                     Next dgi
 
-                    b24Chars(i) = Map(Last)
                     sCdKey = sCdKey & Map(Last)
                 End If
             Next i
@@ -527,20 +517,20 @@ Public Class UtilFunctions
 
     Function GetSize(ByVal filename As String) As Double
         Dim file_requested As New IO.FileInfo(filename)
-        Return CType(file_requested.Length, Double)
+        Return file_requested.Length
     End Function
 
     Function GetSizeKB(ByVal filename As String) As Double
         Dim file_requested As New IO.FileInfo(filename)
-        Return CType(file_requested.Length / 1024, Double)
+        Return file_requested.Length / 1024
     End Function
     Function GetSizeMB(ByVal filename As String) As Double
         Dim file_requested As New IO.FileInfo(filename)
-        Return CType(file_requested.Length / 1024 / 1024, Double)
+        Return file_requested.Length / 1024 / 1024
     End Function
     Function GetSizeGB(ByVal filename As String) As Double
         Dim file_requested As New IO.FileInfo(filename)
-        Return CType(file_requested.Length / 1024 / 1024 / 1024, Double)
+        Return file_requested.Length / 1024 / 1024 / 1024
     End Function
 #End Region
 
@@ -591,7 +581,7 @@ Public Class UtilFunctions
         Catch ex As Exception
 
         End Try
-        Return size * 1
+        Return size
     End Function
 
     Public Function FolderFromFileName(ByVal FileFullPath As String) As String
