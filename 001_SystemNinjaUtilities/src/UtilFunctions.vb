@@ -27,8 +27,8 @@ Public Class UtilFunctions
         If Me.RegKeyExists(key) = True Then
             'Below are variables for the name of the main key, the sub key 
             'and the entire subkey, all for deleting a entire SUBkey.
-            Dim hkey As String
-            Dim realkey As String
+            Dim keyPath As String
+            Dim hive As String
             Dim SubKey As Microsoft.Win32.RegistryKey
             Dim ExKey As String
 
@@ -38,48 +38,48 @@ Public Class UtilFunctions
                 ExKey = key.Remove(0, key.LastIndexOf("\"))
                 ExKey = ExKey.Trim("\"c)
 
-                realkey = "NULL"
-                hkey = "NULL"
-                'This gets the hkey and the subkey
+                hive = "NULL"
+                keyPath = "NULL"
+                'This gets the hive and the key path
                 'from the KEY argument
                 If key.StartsWith("HKLM\") = True Then
-                    realkey = "HKLM"
-                    hkey = key.Replace("HKLM\", "")
-                    hkey = hkey.Replace(ExKey, "")
-                    hkey = hkey.Trim("\"c)
+                    hive = "HKLM"
+                    keyPath = key.Replace("HKLM\", "")
+                    keyPath = keyPath.Replace(ExKey, "")
+                    keyPath = keyPath.Trim("\"c)
                 End If
                 If key.StartsWith("HKCR\") = True Then
-                    realkey = "HKCR"
-                    hkey = key.Replace("HKCR\", "")
-                    hkey = hkey.Replace(ExKey, "")
-                    hkey = hkey.Trim("\"c)
+                    hive = "HKCR"
+                    keyPath = key.Replace("HKCR\", "")
+                    keyPath = keyPath.Replace(ExKey, "")
+                    keyPath = keyPath.Trim("\"c)
                 End If
                 If key.StartsWith("HKCU\") = True Then
-                    realkey = "HKCU"
-                    hkey = key.Replace("HKCU\", "")
-                    hkey = hkey.Replace(ExKey, "")
-                    hkey = hkey.Trim("\"c)
+                    hive = "HKCU"
+                    keyPath = key.Replace("HKCU\", "")
+                    keyPath = keyPath.Replace(ExKey, "")
+                    keyPath = keyPath.Trim("\"c)
                 End If
                 If key.StartsWith("HKUS\") = True Then
-                    realkey = "HKUS"
-                    hkey = key.Replace("HKUS\", "")
-                    hkey = hkey.Replace(ExKey, "")
-                    hkey = hkey.Trim("\"c)
+                    hive = "HKUS"
+                    keyPath = key.Replace("HKUS\", "")
+                    keyPath = keyPath.Replace(ExKey, "")
+                    keyPath = keyPath.Trim("\"c)
                 End If
 
 
                 SubKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("NULL", True)
-                If realkey = "HKLM" Then
-                    SubKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(hkey, True)
+                If hive = "HKLM" Then
+                    SubKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(keyPath, True)
                 End If
-                If realkey = "HKCR" Then
-                    SubKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(hkey, True)
+                If hive = "HKCR" Then
+                    SubKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath, True)
                 End If
-                If realkey = "HKCU" Then
-                    SubKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(hkey, True)
+                If hive = "HKCU" Then
+                    SubKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(keyPath, True)
                 End If
-                If realkey = "HKUS" Then
-                    SubKey = Microsoft.Win32.Registry.Users.OpenSubKey(hkey, True)
+                If hive = "HKUS" Then
+                    SubKey = Microsoft.Win32.Registry.Users.OpenSubKey(keyPath, True)
                 End If
 
 
@@ -107,8 +107,8 @@ Public Class UtilFunctions
 
     Public Sub delete_value(ByVal key As String)
         If Me.RegKeyExists(key) = True Then
-            Dim hkey As String
-            Dim realkey As String
+            Dim keyPath As String
+            Dim hive As String
             Dim SubKey As Microsoft.Win32.RegistryKey
             Dim ExKey As String
 
@@ -118,52 +118,52 @@ Public Class UtilFunctions
                 ExKey = key.Remove(0, key.LastIndexOf("|"))
                 ExKey = ExKey.Trim("|"c)
 
-                realkey = "NULL"
-                hkey = "NULL"
-                'This gets the hkey and the subkey
+                hive = "NULL"
+                keyPath = "NULL"
+                'This gets the hive and the key path
                 'from the KEY argument
                 If key.StartsWith("HKLM\") = True Then
-                    realkey = "HKLM"
-                    hkey = key.Replace("HKLM\", "")
-                    hkey = hkey.Replace(ExKey, "")
-                    hkey = hkey.Trim("\"c)
-                    hkey = hkey.Trim("|"c)
+                    hive = "HKLM"
+                    keyPath = key.Replace("HKLM\", "")
+                    keyPath = keyPath.Replace(ExKey, "")
+                    keyPath = keyPath.Trim("\"c)
+                    keyPath = keyPath.Trim("|"c)
                 End If
                 If key.StartsWith("HKCR\") = True Then
-                    realkey = "HKCR"
-                    hkey = key.Replace("HKCR\", "")
-                    hkey = hkey.Replace(ExKey, "")
-                    hkey = hkey.Trim("\"c)
-                    hkey = hkey.Trim("|"c)
+                    hive = "HKCR"
+                    keyPath = key.Replace("HKCR\", "")
+                    keyPath = keyPath.Replace(ExKey, "")
+                    keyPath = keyPath.Trim("\"c)
+                    keyPath = keyPath.Trim("|"c)
                 End If
                 If key.StartsWith("HKCU\") = True Then
-                    realkey = "HKCU"
-                    hkey = key.Replace("HKCU\", "")
-                    hkey = hkey.Replace(ExKey, "")
-                    hkey = hkey.Trim("\"c)
-                    hkey = hkey.Trim("|"c)
+                    hive = "HKCU"
+                    keyPath = key.Replace("HKCU\", "")
+                    keyPath = keyPath.Replace(ExKey, "")
+                    keyPath = keyPath.Trim("\"c)
+                    keyPath = keyPath.Trim("|"c)
                 End If
                 If key.StartsWith("HKUS\") = True Then
-                    realkey = "HKUS"
-                    hkey = key.Replace("HKUS\", "")
-                    hkey = hkey.Replace(ExKey, "")
-                    hkey = hkey.Trim("\"c)
-                    hkey = hkey.Trim("|"c)
+                    hive = "HKUS"
+                    keyPath = key.Replace("HKUS\", "")
+                    keyPath = keyPath.Replace(ExKey, "")
+                    keyPath = keyPath.Trim("\"c)
+                    keyPath = keyPath.Trim("|"c)
                 End If
 
 
                 SubKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("NULL", True)
-                If realkey = "HKLM" Then
-                    SubKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(hkey, True)
+                If hive = "HKLM" Then
+                    SubKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(keyPath, True)
                 End If
-                If realkey = "HKCR" Then
-                    SubKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(hkey, True)
+                If hive = "HKCR" Then
+                    SubKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(keyPath, True)
                 End If
-                If realkey = "HKCU" Then
-                    SubKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(hkey, True)
+                If hive = "HKCU" Then
+                    SubKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(keyPath, True)
                 End If
-                If realkey = "HKUS" Then
-                    SubKey = Microsoft.Win32.Registry.Users.OpenSubKey(hkey, True)
+                If hive = "HKUS" Then
+                    SubKey = Microsoft.Win32.Registry.Users.OpenSubKey(keyPath, True)
                 End If
 
                 'Now let's delete the value
@@ -196,29 +196,29 @@ Public Class UtilFunctions
                 key = key.TrimEnd("\"c)
             End If
             Dim ckey As String = key
-            Dim test As Microsoft.Win32.RegistryKey
+            Dim regKey As Microsoft.Win32.RegistryKey
             'Get rid of the HKXX part
             If key.StartsWith("HKLM\") Then
                 key = key.Replace("HKLM\", "")
-                test = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(key, True)
+                regKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(key, True)
             ElseIf key.StartsWith("HKCU\") Then
                 key = key.Replace("HKCU\", "")
-                test = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(key, True)
+                regKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(key, True)
             ElseIf key.StartsWith("HKCR\") Then
                 key = key.Replace("HKCR\", "")
-                test = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(key, True)
+                regKey = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(key, True)
             ElseIf key.StartsWith("HKCC\") Then
                 key = key.Replace("HKCC\", "")
-                test = Microsoft.Win32.Registry.CurrentConfig.OpenSubKey(key, True)
+                regKey = Microsoft.Win32.Registry.CurrentConfig.OpenSubKey(key, True)
             ElseIf key.StartsWith("HKUS\") Then
                 key = key.Replace("HKUS\", "")
-                test = Microsoft.Win32.Registry.Users.OpenSubKey(key, True)
+                regKey = Microsoft.Win32.Registry.Users.OpenSubKey(key, True)
             Else
-                test = Nothing
+                regKey = Nothing
             End If
 
-            If test Is Nothing Then
-                Dim file As String
+            If regKey Is Nothing Then
+                Dim valueName As String
                 Dim pos As Integer
 
                 'Reverse the check. Let's check if it, instead, is a VALUE
@@ -236,11 +236,11 @@ Public Class UtilFunctions
                 End If
 
                 pos = ckey.LastIndexOf("\")
-                file = ckey.Remove(0, pos + 1)
+                valueName = ckey.Remove(0, pos + 1)
                 ckey = ckey.Remove(pos)
-                Dim test2 As Object = Microsoft.Win32.Registry.GetValue(ckey, file, Nothing)
+                Dim value As Object = Microsoft.Win32.Registry.GetValue(ckey, valueName, Nothing)
 
-                If test2 Is Nothing Then
+                If value Is Nothing Then
                     Return False
                 Else
                     Return True
