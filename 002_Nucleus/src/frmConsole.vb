@@ -36,13 +36,13 @@ Public Class frmConsole
                         lb.Items.Add("Killed all processes called: " & txt.Text.Remove(0, 5))
 
                     ElseIf txt.Text.StartsWith("search") Then
-                        Dim setValue As String = txt.Text.Remove(0, 6)
-                        setValue = setValue.Trim
+                        Dim searchTerm As String = txt.Text.Remove(0, 6)
+                        searchTerm = searchTerm.Trim
                         ' Escaped for the query string: spaces become "+", so "foo bar" becomes "foo+bar",
                         ' and "&", "#" or "+" become "%26", "%23" or "%2B".
-                        setValue = Net.WebUtility.UrlEncode(setValue)
-                        System.Diagnostics.Process.Start("http://www.google.com.au/#hl=en&output=search&q=" & setValue)
-                        Me.lb.Items.Add("Performed search for: " & setValue)
+                        searchTerm = Net.WebUtility.UrlEncode(searchTerm)
+                        System.Diagnostics.Process.Start("http://www.google.com.au/#hl=en&output=search&q=" & searchTerm)
+                        Me.lb.Items.Add("Performed search for: " & searchTerm)
 
                     ElseIf txt.Text.StartsWith("cal ") Then
                         Dim table As New DataTable

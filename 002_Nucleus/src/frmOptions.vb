@@ -12,9 +12,9 @@ Public Class frmOptions
             daemon.gmail_password = txtGmailPassword.Text
             daemon.continue_checking = True
 
-            Dim gt As New Threading.Thread(AddressOf Nucleus.daemon.check_notifications)
-            gt.IsBackground = True
-            gt.Start()
+            Dim checker As New Threading.Thread(AddressOf Nucleus.daemon.check_notifications)
+            checker.IsBackground = True
+            checker.Start()
         End If
     End Sub
 
