@@ -26,6 +26,7 @@ Public Class ConsoleTests
     <Fact>
     Public Sub Kill_EndsProcessesOfThatName()
         Dim proc As Process = Process.Start(CopyProgram("nucleusdoze"), "60")
+        WaitForProcess("nucleusdoze", True)
         Assert.Equal("Killed all processes called: nucleusdoze", Enter(console, "kill nucleusdoze"))
         Assert.True(proc.WaitForExit(5000))
     End Sub

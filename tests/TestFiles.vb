@@ -14,4 +14,13 @@ Module TestFiles
         IO.File.Copy("/bin/sleep", program)
         Return program
     End Function
+
+    ' Waits up to five seconds until a process of that name is listed, or with running False is gone: a new
+    ' process takes its name only once it runs, and an ended one stays listed until it is reaped.
+    Sub WaitForProcess(ByVal name As String, ByVal running As Boolean)
+        Dim until As Date = Date.Now.AddSeconds(5)
+        While (Process.GetProcessesByName(name).Length > 0) <> running AndAlso Date.Now < until
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
 End Module

@@ -105,9 +105,11 @@ Public Class UtilitiesTests
         Dim program As String = CopyProgram("nucleusnap")
         For Each name As String In {"nucleusnap", "nucleusnap.exe"}
             Dim proc As Process = Process.Start(program, "60")
+            WaitForProcess("nucleusnap", True)
             Assert.True(util.ProcessRunning("nucleusnap"))
             util.EndProcess(name)
             Assert.True(proc.WaitForExit(5000))
+            WaitForProcess("nucleusnap", False)
             Assert.False(util.ProcessRunning("nucleusnap"))
         Next
     End Sub
